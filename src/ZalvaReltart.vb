@@ -78,18 +78,6 @@ Module ZalvaReltart
 
 
 
-        Dim oApp As Object
-        Dim oMail As Object
-        oApp = CreateObject("Outlook.Application")
-        If oApp Is Nothing Then
-            Exit Sub
-        End If
-        ' Item type 0 is a mail item in the Outlook object model.
-        oMail = oApp.CreateItem(0)
-
-        oMail.To = "registration@conductor-tools.example"
-        oMail.Subject = "CYREVIOCalculations Registration Request"
-
         Dim strBody As String = "Licence Code: " & frmE.txtCode.Text & vbNewLine & vbNewLine
         strBody = strBody & "Name: " & frmE.txtFirstName.Text & " " & frmE.txtLastName.Text & vbNewLine
         strBody = strBody & "Company: " & frmE.txtOrganisation.Text & vbNewLine
@@ -100,6 +88,25 @@ Module ZalvaReltart
         strBody = strBody & "Postcode: " & frmE.txtPostcode.Text & vbNewLine
         strBody = strBody & "Country: " & frmE.txtCountry.Text & vbNewLine & vbNewLine & vbNewLine
 
+        MakeEmail("registration@conductor-tools.example", "CYREVIOCalculations Registration Request", strBody)
+
+    End Sub
+    ''' <summary>
+    ''' Builds an Outlook message and shows it for the user to send.
+    ''' </summary>
+    Sub MakeEmail(ByVal strTo As String, ByVal strSubject As String, ByVal strBody As String)
+
+        Dim oApp As Object
+        Dim oMail As Object
+        oApp = CreateObject("Outlook.Application")
+        If oApp Is Nothing Then
+            Exit Sub
+        End If
+        ' Item type 0 is a mail item in the Outlook object model.
+        oMail = oApp.CreateItem(0)
+
+        oMail.To = strTo
+        oMail.Subject = strSubject
         oMail.Body = strBody
         Try
             ' Display(True) shows the message modally, so the user sends or closes it before this
