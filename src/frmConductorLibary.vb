@@ -124,19 +124,16 @@ Public Class frmConductorLibary
         For Each strGroup As String In ZalvaReltart.collConductorGroups
             k.Write(strGroup)
         Next
-        ' Write the number of conductors
-        k.Write(dgConductors.Rows.Count - 1)
-        ' Write each currently displayed conductor
+        ' Copy each currently displayed row into its conductor
         For Each objRow In dgConductors.Rows
-            ' The count written above is Rows.Count - 1, which assumes the new-row placeholder is
-            ' the only row skipped here. For example, 3 conductors plus the placeholder give 4
-            ' rows and a count of 3.
             If Not objRow.IsNewRow Then
                 ' A row with no Tag was typed in by the user, so a conductor object is created for
                 ' it and added to the shared collection.
                 c = objRow.Tag
                 If c Is Nothing Then
                     c = New CYREVIOConductor
+                    ' It belongs to the group on screen.
+                    c.Group = cmbGroup.Text
                     collConductors.Add(c)
                 End If
                 c.Name = objRow.Cells(0).EditedFormattedValue.ToString
@@ -152,8 +149,12 @@ Public Class frmConductorLibary
                 c.EverydayTemperature = CSng(objRow.Cells(8).EditedFormattedValue.ToString)
                 c.MaxAllowableLoad = CSng(objRow.Cells(9).EditedFormattedValue.ToString)
                 c.EveryDayLoad = CSng(objRow.Cells(10).EditedFormattedValue.ToString)
-                c.Write(k)
             End If
+        Next
+        ' Write the number of conductors, then every conductor of every group
+        k.Write(collConductors.Count)
+        For Each c In collConductors
+            c.Write(k)
         Next
         ' The writer is closed before the stream so its buffered data reaches the file before the
         ' library is read back in.
@@ -178,6 +179,9 @@ Public Class frmConductorLibary
             If myConductorLibrary.Length <= 0 Then
                 Exit Sub
             End If
+            lblLibrary.Text = myConductorLibrary
+            My.Settings.ConductorLibrary = myConductorLibrary
+            My.Settings.Save()
         End If
     End Sub
 

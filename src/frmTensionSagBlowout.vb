@@ -403,7 +403,7 @@ Public Class frmTensionSagBlowout
         Dim sLoadCaseID As String
 
         ofd1.DefaultExt = "CYREVIOLoadcaseSet"
-        ofd1.Filter = "CYREVIO Loadcase Set|*.CATANLOadcaseSet"
+        ofd1.Filter = "CYREVIO Loadcase Set|*.CYREVIOLoadcaseSet"
         ofd1.FilterIndex = 1
         If ofd1.ShowDialog() <> DialogResult.OK Then
             Exit Sub

@@ -23,10 +23,10 @@ Friend Module Support
     End Sub
 
     ''' <summary>
-    ''' Runs body while each modal window it opens is handed once to answer, which must close it.
-    ''' Returns the text of every message box, which is closed here.
+    ''' Runs body while each modal window it opens is handed once to answer, from the message loop,
+    ''' and answer must close it. Every message box is answered with reply; its text is returned.
     ''' </summary>
-    Friend Function Answering(body As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
+    Friend Function Answering(body As Action, Optional answer As Action(Of Form) = Nothing, Optional reply As DialogResult = DialogResult.Yes) As List(Of String)
         Dim messages As New List(Of String)
         Dim handled As New HashSet(Of Form)
         Dim deadline As Date = Now.AddSeconds(30)
@@ -39,7 +39,7 @@ Friend Module Support
                         Dim text = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm").GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         If text.DeclaringType.IsInstanceOfType(f) Then
                             messages.Add(CStr(text.GetValue(f)))
-                            f.Close()
+                            f.DialogResult = reply
                         ElseIf answer IsNot Nothing AndAlso Now <= deadline Then
                             f.BeginInvoke(answer, f)
                         Else
@@ -56,6 +56,13 @@ Friend Module Support
         End Try
         Return messages
     End Function
+
+    ''' <summary>
+    ''' Answers a file dialog whose FileName was set beforehand by pressing its Save or Open button.
+    ''' </summary>
+    Friend Sub Press(dialog As Form, button As String)
+        dialog.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Makes and shows a form as the main window does, so its Load runs.

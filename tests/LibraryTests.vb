@@ -1,0 +1,88 @@
+Imports System.IO
+
+Public Class LibraryTests
+    ''' <summary>
+    ''' A copy of the starter library with a second group "Spare" that holds Mars, loaded as
+    ''' Load Conductor Library loads it.
+    ''' </summary>
+    Private Function TwoGroupLibrary() As String
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".CYREVIOConductorLibrary")
+        IO.File.Copy(StarterLibrary, file)
+        myConductorLibrary = file
+        ReadConductorLibrary(file)
+        collConductorGroups.Add("Spare")
+        collConductors.Single(Function(c) c.Name = "Mars").Group = "Spare"
+        Return file
+    End Function
+
+    <Fact>
+    Sub SaveKeepsEveryGroupAMovedConductorAndANewRowInTheShownGroup()
+        Dim file = TwoGroupLibrary()
+        Dim f = Open(Of frmConductorLibary)()
+        f.dgConductors.CurrentCell = f.dgConductors.Rows(0).Cells(0)
+        f.ctmConductorOperations.Show(f.dgConductors, New Drawing.Point(10, 10))
+        f.tsMoveGroup.ShowDropDown()
+        f.tsMoveGroup.DropDownItems(1).PerformClick()
+        f.ctmConductorOperations.Close()
+        f.cmbGroup.SelectedIndex = 1
+        f.dgConductors.Rows.Add("Oak", "AAAC 7/4.75", "124", "3.4", "14.25", "59", "23", "36.3", "15", "50", "18")
+        f.SaveExitToolStripMenuItem.PerformClick()
+
+        ReadConductorLibrary(file)
+        Assert.Equal({"Standard", "Spare"}, collConductorGroups)
+        Assert.Equal(5, collConductors.Count)
+        Assert.Equal({"Dog", "Mars", "Oak"}, collConductors.Where(Function(c) c.Group = "Spare").Select(Function(c) c.Name).OrderBy(Function(n) n))
+        Assert.Equal(36.3F, collConductors.Single(Function(c) c.Name = "Oak").CBL)
+    End Sub
+
+    <Fact>
+    Sub ANewLibraryIsTheOneOpenedAtTheNextStart()
+        TwoGroupLibrary()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".CYREVIOConductorLibrary")
+        Dim f = Open(Of frmConductorLibary)()
+        f.sfd1.FileName = file
+        Answering(Sub() f.NewConductorLibraryToolStripMenuItem.PerformClick(), Sub(d) Press(d, "Save"))
+        Assert.Equal(file, f.lblLibrary.Text)
+        f.SaveExitToolStripMenuItem.PerformClick()
+
+        My.Settings.LicenceAcceptance = True
+        My.Settings.TimesRun = 0
+        Dim main = Open(Of frmZalvaRel)()
+        main.Dispose()
+        Assert.Equal(file, myConductorLibrary)
+        Assert.Empty(collConductors)
+        LoadStarterLibrary()
+    End Sub
+
+    <Fact>
+    Sub AVersion1FilePutsItsConductorsInGroupStandard()
+        Dim file = Path.GetTempFileName()
+        Using k As New BinaryWriter(IO.File.Create(file))
+            k.Write("CYREVIOConductorLibrary")
+            k.Write(1)
+            k.Write(1)
+            k.Write("Old") : k.Write("Version 1")
+            For i = 1 To 9
+                k.Write(CSng(i))
+            Next
+            k.Write("") : k.Write("") : k.Write(0.0F)
+        End Using
+        ReadConductorLibrary(file)
+        Assert.Equal({"Standard"}, collConductorGroups)
+        Assert.Equal("Standard", Assert.Single(collConductors).Group)
+        Assert.Equal(9.0F, collConductors(0).EveryDayLoad)
+    End Sub
+
+    <Fact>
+    Sub AFileWithTheWrongHeaderIsRefusedAndLeavesTheGroups()
+        TwoGroupLibrary()
+        Dim file = Path.GetTempFileName()
+        Using k As New BinaryWriter(IO.File.Create(file))
+            k.Write("CYREVIOCalculatorLoadcaseSet")
+            k.Write(2)
+        End Using
+        Dim messages = Answering(Sub() ReadConductorLibrary(file))
+        Assert.Equal({"The selected file is not a CYREVIO Conductor Library"}, messages)
+        Assert.Equal({"Standard", "Spare"}, collConductorGroups)
+    End Sub
+End Class
