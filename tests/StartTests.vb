@@ -18,3 +18,40 @@ Public Class StartTests
         End Try
     End Sub
 End Class
+
+Public Class MainWindowTests
+    <Fact>
+    Sub EverySecondUnregisteredStartOffersTheRegistrationEmail()
+        My.Settings.LicenceAcceptance = True
+        My.Settings.TimesRun = 1
+        Dim offered As Boolean
+        Dim f As frmZalvaRel = Nothing
+        Answering(Sub() f = Open(Of frmZalvaRel)(),
+            Sub(d)
+                offered = TypeOf d Is frmEmail
+                d.Close()
+            End Sub)
+        f.Dispose()
+        Assert.True(offered)
+        Assert.Equal(0, My.Settings.TimesRun)
+    End Sub
+
+    <Fact>
+    Sub TheCalculatorsRefuseWithNoConductorLibraryLoaded()
+        My.Settings.LicenceAcceptance = True
+        My.Settings.TimesRun = 0
+        Dim f = Open(Of frmZalvaRel)()
+        Dim before = Application.OpenForms.Count
+        collConductors.Clear()
+        Dim messages = Answering(
+            Sub()
+                f.btnFinalTension.PerformClick()
+                f.btnInitialTension.PerformClick()
+                f.btnTensionSagBlowout.PerformClick()
+                f.btnStringingTable.PerformClick()
+            End Sub)
+        Assert.Equal(Enumerable.Repeat("No Conductor Library loaded", 4), messages)
+        Assert.Equal(before, Application.OpenForms.Count)
+        f.Dispose()
+    End Sub
+End Class
