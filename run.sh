@@ -18,7 +18,7 @@ if [ -n "$missing" ]; then
 fi
 
 pgrep -x cupsd >/dev/null || $sudo cupsd
-for _ in $(seq 50); do lpstat -r >/dev/null 2>&1 && break; sleep 0.2; done
+for _ in $(seq 50); do lpstat -r 2>/dev/null | grep -q "scheduler is running" && break; sleep 0.2; done
 if ! lpstat -p PDF >/dev/null 2>&1; then
     $sudo lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
     $sudo lpadmin -d PDF
@@ -27,7 +27,8 @@ export MONO_IOMAP=all
 
 case "${1:-}" in
 test)
-    if [ ! -e /tmp/.X11-unix/X99 ]; then
+    if ! pgrep -f 'Xvfb :99' >/dev/null; then
+        rm -f /tmp/.X99-lock /tmp/.X11-unix/X99
         Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
         for _ in $(seq 50); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 0.2; done
     fi
