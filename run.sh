@@ -17,7 +17,7 @@ if [ -n "$missing" ]; then
     $sudo env DEBIAN_FRONTEND=noninteractive apt-get install -y --no-install-recommends $missing
 fi
 
-pgrep -x cupsd >/dev/null || $sudo cupsd
+lpstat -r 2>/dev/null | grep -q "scheduler is running" || $sudo cupsd
 for _ in $(seq 50); do lpstat -r 2>/dev/null | grep -q "scheduler is running" && break; sleep 0.2; done
 if ! lpstat -p PDF >/dev/null 2>&1; then
     $sudo lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
