@@ -24,9 +24,10 @@ Friend Module Support
 
     ''' <summary>
     ''' Runs body while each modal window it opens is handed once to answer, from the message loop,
-    ''' and answer must close it. Every message box is answered with reply; its text is returned.
+    ''' and answer must close it. Every message box is answered Yes (or OK); its text, which Mono
+    ''' keeps in msgbox_text, is returned.
     ''' </summary>
-    Friend Function Answering(body As Action, Optional answer As Action(Of Form) = Nothing, Optional reply As DialogResult = DialogResult.Yes) As List(Of String)
+    Friend Function Answering(body As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
         Dim messages As New List(Of String)
         Dim handled As New HashSet(Of Form)
         Dim deadline As Date = Now.AddSeconds(30)
@@ -39,7 +40,7 @@ Friend Module Support
                         Dim text = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm").GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         If text.DeclaringType.IsInstanceOfType(f) Then
                             messages.Add(CStr(text.GetValue(f)))
-                            f.DialogResult = reply
+                            f.DialogResult = DialogResult.Yes
                         ElseIf answer IsNot Nothing AndAlso Now <= deadline Then
                             f.BeginInvoke(answer, f)
                         Else
