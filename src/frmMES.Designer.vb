@@ -78,7 +78,6 @@ Partial Class frmMES
         Me.nudDecimalPoints.Name = "nudDecimalPoints"
         Me.nudDecimalPoints.Size = New System.Drawing.Size(60, 23)
         Me.nudDecimalPoints.TabIndex = 3
-        Me.nudDecimalPoints.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Label2
         '

@@ -21,6 +21,12 @@ Public Class MESTests
             Dim tension = Open(Of frmTensionCalculator)()
             Assert.Equal("244.95", tension.txtMES.Text)
             tension.Dispose()
+
+            Dim again = Open(Of frmMES)()
+            Assert.Equal(2, again.nudDecimalPoints.Value)
+            Assert.Equal("N2", My.Settings.FMString)
+            Assert.Equal(2, My.Settings.MESDecimalPoints)
+            again.Dispose()
         Finally
             f.Dispose()
             fmString = "N1"
