@@ -70,6 +70,7 @@ Public Class frmConductorLibary
         Dim X As Integer
         Dim versionNumber As Integer = 2
         Dim v As String
+        Dim shown As New List(Of CYREVIOConductor)
 
         ' Clear flag indicating if there is an unsaved Conductors
         wasErrorSaving = False
@@ -149,11 +150,14 @@ Public Class frmConductorLibary
                 c.EverydayTemperature = CSng(objRow.Cells(8).EditedFormattedValue.ToString)
                 c.MaxAllowableLoad = CSng(objRow.Cells(9).EditedFormattedValue.ToString)
                 c.EveryDayLoad = CSng(objRow.Cells(10).EditedFormattedValue.ToString)
+                shown.Add(c)
             End If
         Next
-        ' Write the number of conductors, then every conductor of every group
-        k.Write(collConductors.Count)
-        For Each c In collConductors
+        ' Write the number of conductors, then those of the other groups and the grid's rows, so a
+        ' row gone from the grid is not written
+        Dim saved = collConductors.Where(Function(d) d.Group <> cmbGroup.Text OrElse shown.Contains(d)).ToList()
+        k.Write(saved.Count)
+        For Each c In saved
             c.Write(k)
         Next
         ' The writer is closed before the stream so its buffered data reaches the file before the

@@ -16,7 +16,7 @@ Public Class LibraryTests
     End Function
 
     <Fact>
-    Sub SaveKeepsEveryGroupAMovedConductorAndANewRowInTheShownGroup()
+    Sub SaveKeepsEveryGroupAMovedConductorAndANewRowAndDropsARemovedRow()
         Dim file = TwoGroupLibrary()
         Dim f = Open(Of frmConductorLibary)()
         f.dgConductors.CurrentCell = f.dgConductors.Rows(0).Cells(0)
@@ -26,12 +26,14 @@ Public Class LibraryTests
         f.ctmConductorOperations.Close()
         f.cmbGroup.SelectedIndex = 1
         f.dgConductors.Rows.Add("Oak", "AAAC 7/4.75", "124", "3.4", "14.25", "59", "23", "36.3", "15", "50", "18")
+        ' Mono's Delete key removes the row without raising UserDeletingRow.
+        f.dgConductors.Rows.Remove(f.dgConductors.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "Mars"))
         f.SaveExitToolStripMenuItem.PerformClick()
 
         ReadConductorLibrary(file)
         Assert.Equal({"Standard", "Spare"}, collConductorGroups)
-        Assert.Equal(5, collConductors.Count)
-        Assert.Equal({"Dog", "Mars", "Oak"}, collConductors.Where(Function(c) c.Group = "Spare").Select(Function(c) c.Name).OrderBy(Function(n) n))
+        Assert.Equal(4, collConductors.Count)
+        Assert.Equal({"Dog", "Oak"}, collConductors.Where(Function(c) c.Group = "Spare").Select(Function(c) c.Name).OrderBy(Function(n) n))
         Assert.Equal(36.3F, collConductors.Single(Function(c) c.Name = "Oak").CBL)
     End Sub
 
