@@ -45,6 +45,8 @@ Public Class frmCalculateCBL
 
         ' This index is valid only because UpdateConductorList fills the combo and
         ' collConductorsInGroup in the same order.
+        ' Clearing the items leaves no conductor selected.
+        If cmbConductor.SelectedIndex = -1 Then Exit Sub
         PickedConductor = collConductorsInGroup(cmbConductor.SelectedIndex)
 
         lblCBL.Text = PickedConductor.CBL.ToString("N3")
@@ -176,10 +178,11 @@ Public Class frmCalculateCBL
                 C3 = CSng(myDesign.CatenaryConstant1 * A * mES) ^ 2
 
                 DT = Tension1
+                iLoopCount = 0
                 Do
                     ' One Newton step on f(DT) = DT^3 + C2*DT^2 - C3, whose derivative is 3*DT^2 +
                     ' 2*C2*DT. Stops when a step is no more than 1 N, or once iLoopCount passes
-                    ' 1000.
+                    ' 1000 in this pass.
                     T1 = (DT ^ 2 * (DT + C2) - C3) / (DT * (3 * DT + 2 * C2))
                     DT = DT - T1
                     iLoopCount += 1
@@ -217,8 +220,9 @@ Public Class frmCalculateCBL
                     EveryDayTension = EveryDayTension + FineTune
                 End If
 
-                ' NLoops > 100 allows 101 passes before giving up and showing "Can't Calculate".
-                If NLoops > 100 Or myDesign.EveryDayLoad = 0 Then
+                ' NLoops > 100 allows 101 passes before giving up and showing "Can't Calculate"; a
+                ' trial everyday tension of zero or less gives up at once.
+                If NLoops > 100 Or EveryDayTension <= 0 Then
                     ResultFound = False
                     bTensionFound = False
                     Exit Do

@@ -19,14 +19,18 @@ Public Class frmConductorGroups
         Dim oldname As String
         Dim row As Integer
         Dim cond As CYREVIOConductor
+        ' Each conductor's group before any rename, so renames that swap names do not mix groups.
+        Dim before = ZalvaReltart.collConductors.ToDictionary(Function(c) c, Function(c) c.Group)
+        ' Every name is checked before any is applied, so a blank name changes no group.
+        For Each r In dgGroups.Rows
+            If Not r.IsNewRow AndAlso CStr(r.Cells(0).EditedFormattedValue).Length = 0 Then
+                MsgBox("Group name cannot be blank")
+                Exit Sub
+            End If
+        Next
         For Each r In dgGroups.Rows
             If Not r.IsNewRow Then
                 newname = r.Cells(0).EditedFormattedValue
-                If newname.Length = 0 Then
-                    MsgBox("Group name cannot be blank")
-                    ' The form stays open, but changes already applied for earlier rows remain.
-                    Exit Sub
-                End If
                 ' A row past the collection's end is a new group; once appended, the comparison
                 ' below finds the same name and does nothing.
                 If row > ZalvaReltart.collConductorGroups.Count - 1 Then
@@ -40,8 +44,8 @@ Public Class frmConductorGroups
                     ZalvaReltart.collConductorGroups(row) = newname
                     'update all conductors pointing to old group
                     For Each cond In ZalvaReltart.collConductors
-                        ' Conductors are matched by exact old name.
-                        If cond.Group = oldname Then
+                        ' Conductors are matched by the exact name they had before the save.
+                        If before(cond) = oldname Then
                             cond.Group = newname
                         End If
                     Next

@@ -35,7 +35,7 @@ Public Class frmConductorLibary
         If retVal = MsgBoxResult.Yes Then
             ' Removing the conductor from the shared collection keeps it from reappearing when the
             ' group is shown again.
-            c = dgConductors.SelectedRows(0).Tag
+            c = e.Row.Tag
             ZalvaReltart.collConductors.Remove(c)
         Else
             e.Cancel = True
@@ -173,12 +173,13 @@ Public Class frmConductorLibary
 
     Private Sub NewConductorLibraryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewConductorLibraryToolStripMenuItem.Click
         If MsgBox("Do you want to create a new Conductor Libray?", MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.Yes Then
-            ZalvaReltart.collConductors.Clear()
-            dgConductors.Rows.Clear()
             sfd1.DefaultExt = "CYREVIO Conductor Library"
             sfd1.Filter = "CYREVIO Conductor Library|*.CYREVIOConductorLibrary"
             sfd1.AddExtension = True
-            sfd1.ShowDialog()
+            ' Cancelling the dialog keeps the library that is open.
+            If sfd1.ShowDialog() <> DialogResult.OK Then Exit Sub
+            ZalvaReltart.collConductors.Clear()
+            dgConductors.Rows.Clear()
             myConductorLibrary = sfd1.FileName
             If myConductorLibrary.Length <= 0 Then
                 Exit Sub
@@ -195,8 +196,7 @@ Public Class frmConductorLibary
         ofd1.DefaultExt = "CYREVIOConductorLibrary"
         ofd1.Filter = "CYREVIO Conductor Library|*.CYREVIOConductorLibrary"
         ofd1.FilterIndex = 1
-        ofd1.ShowDialog()
-        If ofd1.FileName.Length > 0 Then
+        If ofd1.ShowDialog() = DialogResult.OK Then
             myConductorLibrary = ofd1.FileName
             ' Both shared collections are emptied first so nothing from the previous library
             ' remains beside what is read.
@@ -274,7 +274,8 @@ Public Class frmConductorLibary
         Dim s As String
         s = e.ClickedItem.Text
         ' The row is removed after its group changes because the grid only shows conductors of the
-        ' selected group.
+        ' selected group. The new row and rows typed in since the last save have no conductor yet.
+        If dgConductors.CurrentRow.Tag Is Nothing Then Exit Sub
         CType(dgConductors.CurrentRow.Tag, CYREVIOConductor).Group = s
         dgConductors.Rows.Remove(dgConductors.CurrentRow)
     End Sub

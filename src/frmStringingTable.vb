@@ -52,6 +52,8 @@ Public Class frmStringingTable
         ErrorProvider1.SetError(cmbConductor, "")
 
         ' Relies on UpdateConductorList adding combo items and list entries in the same order.
+        ' Clearing the items leaves no conductor selected.
+        If cmbConductor.SelectedIndex = -1 Then Exit Sub
         PickedConductor = collConductorsInGroup(cmbConductor.SelectedIndex)
         ZalvaReltart.iConductor = cmbConductor.SelectedIndex
 
@@ -395,10 +397,12 @@ Public Class frmStringingTable
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click, tsPrint.Click
         Dim pSize As PaperSize = New PaperSize()
-        ' The paper is restored by name only; an empty setting leaves the printer default.
+        ' The printer's paper of the saved name is restored; an empty setting, or a name the printer
+        ' lacks, leaves the printer default.
         If My.Settings.LastPrintPaperSize.Length > 0 Then
-            pSize.PaperName = My.Settings.LastPrintPaperSize
-            pDoc.DefaultPageSettings.PaperSize = pSize
+            For Each pSize In pDoc.PrinterSettings.PaperSizes
+                If pSize.PaperName = My.Settings.LastPrintPaperSize Then pDoc.DefaultPageSettings.PaperSize = pSize
+            Next
         End If
         pageSet.PageSettings = pDoc.DefaultPageSettings
         ' Forced to landscape each time, before the dialog opens, so the user can still change it.
@@ -658,6 +662,10 @@ Public Class frmStringingTable
             x += dgSags.Columns(c).Width
         Next c
         e.Graphics.DrawLine(Pens.Gray, x, dy, x, py)
+        fontTitle.Dispose()
+        fontHeading.Dispose()
+        fontText.Dispose()
+        sf.Dispose()
 
 
     End Sub

@@ -29,6 +29,8 @@ Public Class frmTensionCalculator
 
         ' This relies on cmbConductor items and collConductorsInGroup having the same order.
         ' UpdateConductorList fills both in one loop.
+        ' Clearing the items leaves no conductor selected.
+        If cmbConductor.SelectedIndex = -1 Then Exit Sub
         PickedConductor = collConductorsInGroup(cmbConductor.SelectedIndex)
         iConductor = cmbConductor.SelectedIndex
 

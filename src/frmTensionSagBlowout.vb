@@ -232,6 +232,8 @@ Public Class frmTensionSagBlowout
 
         ' Relies on cmbConductor items and collConductorsInGroup being filled in the same order by
         ' UpdateConductorList.
+        ' Clearing the items leaves no conductor selected.
+        If cmbConductor.SelectedIndex = -1 Then Exit Sub
         PickedConductor = collConductorsInGroup.Item(cmbConductor.SelectedIndex)
         ' Kept in iConductor so cmbGroup_SelectedIndexChanged can reselect it when the form is
         ' reopened.
@@ -547,11 +549,12 @@ Public Class frmTensionSagBlowout
         Dim lastPaperSize As PaperSize = New PaperSize()
 
 
-        ' Only the paper name is stored in settings. The rest of the page setup comes from the
-        ' document defaults.
+        ' Only the paper name is stored in settings, and the printer's paper of that name is used.
+        ' The rest of the page setup comes from the document defaults.
         If My.Settings.LastPrintPaperSize.Length > 0 Then
-            lastPaperSize.PaperName = My.Settings.LastPrintPaperSize
-            pDoc.DefaultPageSettings.PaperSize = lastPaperSize
+            For Each lastPaperSize In pDoc.PrinterSettings.PaperSizes
+                If lastPaperSize.PaperName = My.Settings.LastPrintPaperSize Then pDoc.DefaultPageSettings.PaperSize = lastPaperSize
+            Next
         End If
 
         pageSet.PageSettings = pDoc.DefaultPageSettings
@@ -929,6 +932,10 @@ Public Class frmTensionSagBlowout
             colMargin = colMargin + dgCases.Columns.Item(columncount).Width
         Next
         e.Graphics.DrawLine(Pens.Gray, colMargin, yMargin, colMargin, tMargin)
+        faceCaption.Dispose()
+        faceMetric.Dispose()
+        faceTable.Dispose()
+        MyFmt.Dispose()
 
 
     End Sub

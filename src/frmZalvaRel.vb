@@ -33,8 +33,6 @@ Public Class frmZalvaRel
 
     Private Sub frmZalvaRel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim registered As Boolean = False
-        ' Runs on every start, before the licence is checked.
-        postUserDetails()
         ' The GUID is made once, upper-cased and saved at once, so later runs compare registration
         ' keys against the same value.
         If My.Settings.LicenceGuid.Length = 0 Then
@@ -55,6 +53,8 @@ Public Class frmZalvaRel
             Me.Close()
             End
         End If
+        ' Runs on every start, once the licence has been accepted.
+        postUserDetails()
         If My.Settings.RegistrationKey.Length > 0 Then
             Dim strBotKey As String = Decode(My.Settings.RegistrationKey)
             ' Registration holds only when the decoded key equals this installation's LicenceGuid,

@@ -65,6 +65,14 @@ Public Class CalculatorTests
         f.txtStartTension.Text = "500"
         f.btnCalculate.PerformClick()
         Assert.Equal("Can't Calculate", f.lblResultTension.Text)
+
+        ' A short span far from the everyday temperature takes over 1000 Newton steps in all.
+        f.txtStartTemperature.Text = "10"
+        f.txtStartTension.Text = "60"
+        f.txtMES.Text = "50"
+        f.txtFinalTemperature.Text = "50"
+        f.btnCalculate.PerformClick()
+        Assert.InRange(CDbl(f.lblResultTension.Text), 30.0, 30.05)
         f.Dispose()
     End Sub
 
@@ -177,6 +185,15 @@ Public Class CalculatorTests
         table.txtSpanIncrement.Text = "2"
         table.btnCalculate.PerformClick()
         Assert.True(PageCount(table.pDoc) > 1)
+        ' A second print restores the printer's paper of the name the first one saved.
+        My.Settings.LastPrintPaperSize = "A4"
+        Dim paper As PaperSize = Nothing
+        Answering(Sub() table.btnPrint.PerformClick(),
+            Sub(d)
+                paper = table.pDoc.DefaultPageSettings.PaperSize
+                d.Close()
+            End Sub)
+        Assert.Equal(1169, paper.Height)
         table.Dispose()
 
         Dim cases = Open(Of frmTensionSagBlowout)()

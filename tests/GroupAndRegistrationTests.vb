@@ -14,6 +14,15 @@ Public Class GroupAndRegistrationTests
         Assert.Equal({"Group name cannot be blank"}, messages)
         Assert.Equal({"Main"}, collConductorGroups)
         f.Dispose()
+
+        collConductorGroups.Add("Spare")
+        collConductors.Single(Function(c) c.Name = "Mars").Group = "Spare"
+        f = Open(Of frmConductorGroups)()
+        f.dgGroups.Rows(0).Cells(0).Value = "Spare"
+        f.dgGroups.Rows(1).Cells(0).Value = "Main"
+        f.btnSave.PerformClick()
+        Assert.Equal({"Spare", "Main"}, collConductorGroups)
+        Assert.Equal({"Mars"}, collConductors.Where(Function(c) c.Group = "Main").Select(Function(c) c.Name))
     End Sub
 
     <Fact>

@@ -38,6 +38,50 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
+    Sub DeletedRowsLoseTheirConductorsAndTheNewRowIsNotMoved()
+        TwoGroupLibrary()
+        Dim f = Open(Of frmConductorLibary)()
+        f.dgConductors.CurrentCell = f.dgConductors.Rows(f.dgConductors.NewRowIndex).Cells(0)
+        f.ctmConductorOperations.Show(f.dgConductors, New Drawing.Point(10, 10))
+        f.tsMoveGroup.ShowDropDown()
+        f.tsMoveGroup.DropDownItems(1).PerformClick()
+        f.ctmConductorOperations.Close()
+        Assert.Equal(4, f.dgConductors.Rows.Count)
+
+        ' Dog and ACSR 54/7/3.53 are deleted as Windows' Delete key deletes selected rows, lowest
+        ' first; Mono's Delete key raises no UserDeletingRow.
+        f.dgConductors.ClearSelection()
+        f.dgConductors.Rows(0).Selected = True
+        f.dgConductors.Rows(2).Selected = True
+        Dim deleting = GetType(DataGridView).GetMethod("OnUserDeletingRow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Answering(
+            Sub()
+                For Each row In f.dgConductors.SelectedRows.Cast(Of DataGridViewRow).OrderBy(Function(r) r.Index).ToList()
+                    deleting.Invoke(f.dgConductors, {New DataGridViewRowCancelEventArgs(row)})
+                    f.dgConductors.Rows.Remove(row)
+                Next
+            End Sub)
+        f.cmbGroup.SelectedIndex = 1
+        f.cmbGroup.SelectedIndex = 0
+        Assert.Equal({"Drake"}, From r In f.dgConductors.Rows.Cast(Of DataGridViewRow) Where Not r.IsNewRow Select CStr(r.Cells(0).Value))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Sub CancellingTheNewOrOpenDialogKeepsTheLibrary()
+        Dim file = TwoGroupLibrary()
+        Dim f = Open(Of frmConductorLibary)()
+        Answering(Sub() f.NewConductorLibraryToolStripMenuItem.PerformClick(), Sub(d) Press(d, "Cancel"))
+        f.ofd1.FileName = StarterLibrary
+        Answering(Sub() f.LoadConductorLibraryToolStripMenuItem.PerformClick(), Sub(d) Press(d, "Cancel"))
+        Assert.Equal(file, myConductorLibrary)
+        Assert.Equal({"Standard", "Spare"}, collConductorGroups)
+        Assert.Equal(4, collConductors.Count)
+        Assert.Equal(4, f.dgConductors.Rows.Count)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Sub ANewLibraryIsTheOneOpenedAtTheNextStart()
         TwoGroupLibrary()
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".CYREVIOConductorLibrary")

@@ -1,14 +1,28 @@
 Public Class StartTests
     <Fact>
-    Sub LoadCountsAnUnregisteredRunAndReadsTheLibrary()
-        My.Settings.LicenceAcceptance = True
+    Sub LoadSendsNothingBeforeTheLicenceIsAcceptedCountsAnUnregisteredRunAndReadsTheLibrary()
+        My.Settings.LicenceAcceptance = False
         My.Settings.RegistrationKey = ""
         My.Settings.TimesRun = 0
         My.Settings.ConductorLibrary = StarterLibrary
         collConductors.Clear()
+        ' The details file is written in the temp folder before its upload, which fails here.
+        Dim details = "*_" & Environment.UserName & "_" & Environment.MachineName & "_V*"
+        For Each old In IO.Directory.GetFiles(IO.Path.GetTempPath(), details)
+            IO.File.Delete(old)
+        Next
 
-        Dim f = Open(Of frmZalvaRel)()
+        Dim sentBeforeAccepting As Boolean = True
+        Dim f As frmZalvaRel = Nothing
+        Answering(Sub() f = Open(Of frmZalvaRel)(),
+            Sub(d)
+                sentBeforeAccepting = IO.Directory.GetFiles(IO.Path.GetTempPath(), details).Any()
+                CType(d, frmLicenceAgreement).rbAccept.Checked = True
+                CType(d, frmLicenceAgreement).Button1.PerformClick()
+            End Sub)
         Try
+            Assert.False(sentBeforeAccepting)
+            Assert.True(My.Settings.LicenceAcceptance)
             Assert.EndsWith("Unregistered Version", f.Text)
             Assert.Equal(1, My.Settings.TimesRun)
             Assert.Equal(StarterLibrary, myConductorLibrary)
