@@ -396,7 +396,7 @@ Public Class frmStringingTable
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click, tsPrint.Click
-        Dim pSize As PaperSize = New PaperSize()
+        Dim pSize As PaperSize
         ' The printer's paper of the saved name is restored; an empty setting, or a name the printer
         ' lacks, leaves the printer default.
         If My.Settings.LastPrintPaperSize.Length > 0 Then

@@ -546,7 +546,7 @@ Public Class frmTensionSagBlowout
 
     Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         Dim PrintPrev As PrintPreviewDialog
-        Dim lastPaperSize As PaperSize = New PaperSize()
+        Dim lastPaperSize As PaperSize
 
 
         ' Only the paper name is stored in settings, and the printer's paper of that name is used.
