@@ -15,11 +15,7 @@ Module ZalvaReltart
     ''' </summary>
     Function CalcStartTension(MES As Single, myDesign As CYREVIOConductorDesignData, Stringing As Single) As Single
 
-        Dim StringingStress As Single = myDesign.SIBreakingLoad * Stringing / 100
-        Dim TotalConductorLoad As Single = Math.Sqrt((myDesign.SISelfWeight ^ 2) + (myDesign.SIWindPressure * myDesign.SIDiameter) ^ 2)
-        Dim MELStress As Single = myDesign.SIBreakingLoad * myDesign.MaxAllowableLoad / 100
-
-        Return StringingStress
+        Return myDesign.SIBreakingLoad * Stringing / 100
     End Function
     ''' <summary>
     ''' Shifts each letter back within A to Z and each digit back within 0 to 9 by the next digit of
@@ -187,11 +183,9 @@ Module ZalvaReltart
 
     End Sub
     Public Sub EnableDoubleBuffered(dgv As DataGridView)
-        Dim dgvType As Type = dgv.[GetType]()
         ' DoubleBuffered is protected on Control, so it can only be set from here through
         ' reflection with NonPublic binding.
-        Dim pi As Reflection.PropertyInfo = dgvType.GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        pi.SetValue(dgv, True, Nothing)
+        dgv.GetType().GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(dgv, True, Nothing)
     End Sub
 
 End Module
