@@ -135,7 +135,7 @@ Public Class frmZalvaRel
         f.Show()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnStringingTable.Click
+    Private Sub btnStringingTable_Click(sender As Object, e As EventArgs) Handles btnStringingTable.Click
         If collConductors.Count = 0 Then
             MsgBox("No Conductor Library loaded")
             Exit Sub
@@ -202,12 +202,11 @@ Public Class frmZalvaRel
     Private Sub postUserDetails()
 
         Try
-            Dim strDate As Date = Date.UtcNow
-            Dim shortStrDate As String = strDate.ToShortDateString
+            Dim shortStrDate As String = Date.UtcNow.ToShortDateString
             ' Slashes from the short date are replaced because "/" cannot appear in a file name.
             shortStrDate = shortStrDate.Replace("/", "-")
-            Dim proposedPath As String
-            proposedPath = System.IO.Directory.GetCurrentDirectory
+            Dim previousDirectory As String
+            previousDirectory = System.IO.Directory.GetCurrentDirectory
             Try
                 ' The file name is relative, so it is written in the temp folder; the previous
                 ' directory is restored on success and on failure.
@@ -227,9 +226,9 @@ Public Class frmZalvaRel
                 Client.UploadFile("https://www.vendor.example//ZalvaRelTracker//upload.php", "POST", strFilename)
                 Client.Dispose()
                 File.Delete(strFilename)
-                System.IO.Directory.SetCurrentDirectory(proposedPath)
+                System.IO.Directory.SetCurrentDirectory(previousDirectory)
             Catch ex As Exception
-                System.IO.Directory.SetCurrentDirectory(proposedPath)
+                System.IO.Directory.SetCurrentDirectory(previousDirectory)
             End Try
 
         Catch ex As Exception
