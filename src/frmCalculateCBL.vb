@@ -79,12 +79,12 @@ Public Class frmCalculateCBL
         Dim FinalTemperature As Single
         Dim WindPressure As Single
         Dim StartTension As Single
-        Dim mES As Single
+        Dim MES As Single
         Dim bAnyInputInvalid As Boolean
         Dim bTensionFound As Boolean
-        Dim ResultFound As Boolean
+        Dim bSearching As Boolean
         Dim iSgnEveryday As Integer
-        Dim iSgnPreviouslyday As Integer
+        Dim iSgnPrevious As Integer
         Dim NLoops As Integer
         Dim FineTune As Single
         Dim EveryDayTension As Single
@@ -143,7 +143,7 @@ Public Class frmCalculateCBL
             WindPressure = CSng(txtStartWind.Text)
             ' Converts kN to N, e.g. 12.5 kN becomes 12500.
             StartTension = CSng(txtStartTension.Text) * 1000
-            mES = CSng(txtMES.Text)
+            MES = CSng(txtMES.Text)
 
             myDesign.WindPressure = WindPressure
             myDesign.ConductorCalculations()
@@ -155,18 +155,18 @@ Public Class frmCalculateCBL
             End If
 
             EveryDayTension = myDesign.EveryDayLoad
-            ResultFound = True
+            bSearching = True
             iSgnEveryday = 0
-            iSgnPreviouslyday = 0
+            iSgnPrevious = 0
             NLoops = 0
             FineTune = 1
 
             bFirstTimeInLoop = True
-            Do While ResultFound
+            Do While bSearching
 
                 NLoops = NLoops + 1
 
-                Tension1 = CalcStartTension(mES, myDesign, EveryDayTension)
+                Tension1 = CalcStartTension(MES, myDesign, EveryDayTension)
 
                 'Calculate Total specific weight
                 A = Math.Sqrt(myDesign.SISelfWeight ^ 2 + (WindPressure * myDesign.SIDiameter) ^ 2)
@@ -174,8 +174,8 @@ Public Class frmCalculateCBL
                 ' C2 and C3 are the coefficients of the cubic DT^2*(DT + C2) = C3. C2 uses self
                 ' weight at the trial tension Tension1 plus the temperature shift, and C3 uses the
                 ' wind-loaded weight A.
-                C2 = CSng(myDesign.CatenaryConstant1 * myDesign.SelfWeight * mES / Tension1) ^ 2 - Tension1 + myDesign.CatenaryConstant2 * (StartTemperature - FinalTemperature)
-                C3 = CSng(myDesign.CatenaryConstant1 * A * mES) ^ 2
+                C2 = (myDesign.CatenaryConstant1 * myDesign.SelfWeight * MES / Tension1) ^ 2 - Tension1 + myDesign.CatenaryConstant2 * (StartTemperature - FinalTemperature)
+                C3 = (myDesign.CatenaryConstant1 * A * MES) ^ 2
 
                 DT = Tension1
                 iLoopCount = 0
@@ -192,7 +192,7 @@ Public Class frmCalculateCBL
 
                 ' The match tolerance is 1 N, the same units as StartTension.
                 If Math.Abs(DiffTensions) < 1 Then
-                    ResultFound = False
+                    bSearching = False
                     bTensionFound = True
                     Exit Do
                 End If
@@ -200,12 +200,12 @@ Public Class frmCalculateCBL
                 ' Each pass moves the everyday tension by FineTune toward the measured value. When
                 ' the sign of the difference flips, the step shrinks tenfold (1, 0.1, 0.01...) so
                 ' the search closes in from both sides.
-                iSgnPreviouslyday = iSgnEveryday
+                iSgnPrevious = iSgnEveryday
                 ' A negative difference means the computed tension is above the measured one, so
                 ' the everyday value is lowered.
                 If DiffTensions < 0 Then
                     iSgnEveryday = -1
-                    If Not bFirstTimeInLoop AndAlso iSgnEveryday <> iSgnPreviouslyday Then
+                    If Not bFirstTimeInLoop AndAlso iSgnEveryday <> iSgnPrevious Then
                         FineTune = FineTune / 10
                     End If
                     EveryDayTension = EveryDayTension - FineTune
@@ -214,7 +214,7 @@ Public Class frmCalculateCBL
 
                 If DiffTensions > 0 Then
                     iSgnEveryday = +1
-                    If Not bFirstTimeInLoop AndAlso iSgnEveryday <> iSgnPreviouslyday Then
+                    If Not bFirstTimeInLoop AndAlso iSgnEveryday <> iSgnPrevious Then
                         FineTune = FineTune / 10
                     End If
                     EveryDayTension = EveryDayTension + FineTune
@@ -223,7 +223,7 @@ Public Class frmCalculateCBL
                 ' NLoops > 100 allows 101 passes before giving up and showing "Can't Calculate"; a
                 ' trial everyday tension of zero or less gives up at once.
                 If NLoops > 100 Or EveryDayTension <= 0 Then
-                    ResultFound = False
+                    bSearching = False
                     bTensionFound = False
                     Exit Do
                 End If
