@@ -81,7 +81,7 @@ Public Class frmTensionCalculator
         epTensionRelax.SetError(lblResultStringing, "")
     End Sub
 
-    Private Sub txtStartTemperature_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtFTemperature.Validating
+    Private Sub txtFTemperature_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtFTemperature.Validating
         If IsNumeric(txtFTemperature.Text) = False Then
             ErrorProvider1.SetError(txtFTemperature, "Invalid Character")
         Else
@@ -108,7 +108,7 @@ Public Class frmTensionCalculator
         End If
     End Sub
 
-    Private Sub txtFinalTemperature_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtSTemperature.Validating
+    Private Sub txtSTemperature_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtSTemperature.Validating
         If IsNumeric(txtSTemperature.Text) = False Then
             ErrorProvider1.SetError(txtSTemperature, "Invalid Character")
         Else
@@ -160,18 +160,18 @@ Public Class frmTensionCalculator
         Dim TensionStart As Single
         Dim TensionFinal As Single
         Dim EveryDaySag As Single
-        Dim StartSag As Single
+        Dim TotalLoad As Single
         Dim FinalSag As Single
         Dim FinalBO As Single
-        Dim temp1 As Single
-        Dim temp2 As Single
+        Dim C2 As Single
+        Dim C3 As Single
         Dim dStringing As Single
         Dim dPercentage As Single
         Dim newT1 As Single
         Dim dMES As Single
         Dim counter As Integer
         Dim bNoResult As Boolean
-        Dim bDefault As Boolean = True
+        Dim bInputsValid As Boolean = True
 
         epTensionRelax.SetError(lblResultTension, "")
         epTensionRelax.SetError(lblResultStringing, "")
@@ -181,34 +181,34 @@ Public Class frmTensionCalculator
         '-----------------------------------------------------------
         If cmbConductor.SelectedIndex = -1 Then
             ErrorProvider1.SetError(cmbConductor, "No Conductor selected")
-            bDefault = False
+            bInputsValid = False
         End If
 
         If IsNumeric(txtFTemperature.Text) = False Then
             ErrorProvider1.SetError(txtFTemperature, "Invalid Character")
-            bDefault = False
+            bInputsValid = False
         End If
         If IsNumeric(txtStartWind.Text) = False Then
             ErrorProvider1.SetError(txtStartWind, "Invalid Character")
-            bDefault = False
+            bInputsValid = False
         End If
         If IsNumeric(txtStringing.Text) = False Then
             ErrorProvider1.SetError(txtStringing, "Invalid Character")
-            bDefault = False
+            bInputsValid = False
         End If
         If IsNumeric(txtMES.Text) = False Then
             ErrorProvider1.SetError(txtMES, "Invalid Character")
-            bDefault = False
+            bInputsValid = False
         End If
 
         If IsNumeric(txtSTemperature.Text) = False Then
             ErrorProvider1.SetError(txtSTemperature, "Invalid Character")
-            bDefault = False
+            bInputsValid = False
         End If
 
         ' The solve runs only when every input passed its check. Otherwise the error icons stay
         ' set and the results stay empty.
-        If bDefault = True Then
+        If bInputsValid = True Then
             Tstart = txtSTemperature.Text
             Tfinal = txtFTemperature.Text
             WindStart = txtStartWind.Text
@@ -225,14 +225,14 @@ Public Class frmTensionCalculator
             '-------------------------------------------------------------------------------
             'set up the terms of the cubic change of state equation
             '--------------------------------------------------------------------------------
-            StartSag = Math.Sqrt(Math.Pow(myDesign.SISelfWeight, 2) + Math.Pow(WindStart * myDesign.SIDiameter, 2))
-            ' The cubic is rearranged as T^3 + temp1*T^2 = temp2. The start-state term, minus the
-            ' start tension, plus the thermal term for (Tfinal - Tstart) gives temp1.
-            temp1 = (myDesign.CatenaryConstant1 * myDesign.SelfWeight * dMES / TensionStart) ^ 2 - TensionStart + (myDesign.CatenaryConstant2 * (Tfinal - Tstart))
-            ' StartSag holds the resultant load per metre, not a sag. For example, a self weight
+            TotalLoad = Math.Sqrt(Math.Pow(myDesign.SISelfWeight, 2) + Math.Pow(WindStart * myDesign.SIDiameter, 2))
+            ' The cubic is rearranged as T^3 + C2*T^2 = C3. The start-state term, minus the
+            ' start tension, plus the thermal term for (Tfinal - Tstart) gives C2.
+            C2 = (myDesign.CatenaryConstant1 * myDesign.SelfWeight * dMES / TensionStart) ^ 2 - TensionStart + (myDesign.CatenaryConstant2 * (Tfinal - Tstart))
+            ' TotalLoad is the resultant load per metre. For example, a self weight
             ' of 10 N/m with wind of 500 Pa on a 0.02 m diameter gives sqrt(10^2 + 10^2), about
             ' 14.14 N/m.
-            temp2 = (myDesign.CatenaryConstant1 * StartSag * dMES) ^ 2
+            C3 = (myDesign.CatenaryConstant1 * TotalLoad * dMES) ^ 2
 
             '------------------------------------------------------------------------------
             'Use Newtons Method to solve this - Currently X1 = x0 - (f(x0) / f'(x0))
@@ -243,9 +243,9 @@ Public Class frmTensionCalculator
             lblEveryDaySag.Text = EveryDaySag.ToString("N2")
 
             Do
-                ' Newton step for f(T) = T^2(T + temp1) - temp2, whose derivative is T(3T +
-                ' 2*temp1), so newT1 = f/f'. The loop stops once a step is 1 N or less.
-                newT1 = ((TensionFinal ^ 2 * (TensionFinal + temp1)) - temp2) / (TensionFinal * (3 * TensionFinal + temp1 * 2))
+                ' Newton step for f(T) = T^2(T + C2) - C3, whose derivative is T(3T +
+                ' 2*C2), so newT1 = f/f'. The loop stops once a step is 1 N or less.
+                newT1 = ((TensionFinal ^ 2 * (TensionFinal + C2)) - C3) / (TensionFinal * (3 * TensionFinal + C2 * 2))
                 TensionFinal = TensionFinal - newT1
                 counter += 1
                 ' Capping the loop at 1000 steps reports a non-converging case instead of hanging
