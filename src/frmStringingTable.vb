@@ -27,8 +27,8 @@ Public Class frmStringingTable
 
     Private Sub frmStringingTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        For Each sGroups As String In ZalvaReltart.collConductorGroups
-            cmbGroup.Items.Add(sGroups)
+        For Each sGroup As String In ZalvaReltart.collConductorGroups
+            cmbGroup.Items.Add(sGroup)
         Next
 
         ' A saved MES of 0 counts as "not set" and leaves the box empty.
@@ -111,8 +111,8 @@ Public Class frmStringingTable
 
 
             Dim Percentage As Single = CSng(txtStringing.Text)
-            Dim KNTension As Single = (myDesign.SIBreakingLoad * Percentage) / 100
-            lblStartTension.Text = ((KNTension / 1000).ToString("N3"))
+            Dim Tension As Single = (myDesign.SIBreakingLoad * Percentage) / 100
+            lblStartTension.Text = ((Tension / 1000).ToString("N3"))
         End If
 
     End Sub
@@ -202,14 +202,13 @@ Public Class frmStringingTable
         Dim EndSpan As Single
         Dim ErrorCheck As Boolean
         Dim StringingLoad As Single
-        Dim P As Single
-        Dim bStart As Single
-        Dim bMid As Single
-        Dim bFinish As Single
-        Dim L As Single
-        Dim Iterations As Integer
+        Dim TotalLoad As Single
+        Dim C2 As Single
+        Dim C3 As Single
+        Dim Correction As Single
+        Dim H As Single
         Dim ColIndex As Integer
-        Dim RowIndex As Integer
+        Dim SagColIndex As Integer
         Dim Tension As Single
 
         ErrorCheck = False
@@ -291,11 +290,11 @@ Public Class frmStringingTable
                     dgSags.Columns.Add(Temperature.ToString(), Temperature.ToString())
                 Next
 
-                ' With wind at zero, P below reduces to the SI self weight.
+                ' With wind at zero, TotalLoad below reduces to the SI self weight.
                 myDesign.WindPressure = 0
                 myDesign.ConductorCalculations()
 
-                ' This tension is both the reference state in bStart and the first guess for the
+                ' This tension is both the reference state in C2 and the first guess for the
                 ' solver.
                 Tension = ZalvaReltart.CalcStartTension(MES, myDesign, StringingLoad)
 
@@ -312,26 +311,25 @@ Public Class frmStringingTable
                 ColIndex = ColIndex + 1
                 For Temperature As Single = StartTemperature To EndTemperature Step IncTemperature
 
-                    P = Math.Sqrt((myDesign.SISelfWeight ^ 2) + ((myDesign.WindPressure * myDesign.SIDiameter) ^ 2))
+                    TotalLoad = Math.Sqrt((myDesign.SISelfWeight ^ 2) + ((myDesign.WindPressure * myDesign.SIDiameter) ^ 2))
                     ' Only the last term changes with temperature; it shifts the cubic by the
                     ' difference from the everyday temperature.
-                    bStart = (((myDesign.CatenaryConstant1 * myDesign.SelfWeight * MES) / Tension) ^ 2) - Tension + (myDesign.CatenaryConstant2 * (Temperature - TempEveryDay))
-                    bMid = (myDesign.CatenaryConstant1 * P * MES) ^ 2
-                    L = Tension 'Start Tension as an initial value
+                    C2 = (((myDesign.CatenaryConstant1 * myDesign.SelfWeight * MES) / Tension) ^ 2) - Tension + (myDesign.CatenaryConstant2 * (Temperature - TempEveryDay))
+                    C3 = (myDesign.CatenaryConstant1 * TotalLoad * MES) ^ 2
+                    H = Tension 'Start Tension as an initial value
                     'Use Newton-Raphson to get a value of H
                     Do
-                        ' Newton step for L^2(L + bStart) - bMid = 0; the divisor L(3L + 2bStart)
+                        ' Newton step for H^2(H + C2) - C3 = 0; the divisor H(3H + 2C2)
                         ' is the derivative. The loop stops once a correction is 1 or less in
                         ' tension units.
-                        bFinish = ((L ^ 2) * (L + bStart) - bMid) / (L * ((3 * L) + (2 * bStart)))
-                        L = L - bFinish
-                        Iterations = Iterations + 1
-                    Loop While Math.Abs(bFinish) > 1
+                        Correction = ((H ^ 2) * (H + C2) - C3) / (H * ((3 * H) + (2 * C2)))
+                        H = H - Correction
+                    Loop While Math.Abs(Correction) > 1
 
-                    ' L is shown divided by 1000 in the kN row, and as a share of SIBreakingLoad
+                    ' H is shown divided by 1000 in the kN row, and as a share of SIBreakingLoad
                     ' in the %CBL row.
-                    TensionRow.Cells(ColIndex).Value = ((L / 1000).ToString("N2"))
-                    TensionPercentRow.Cells(ColIndex).Value = (((L / myDesign.SIBreakingLoad) * 100).ToString("N2"))
+                    TensionRow.Cells(ColIndex).Value = ((H / 1000).ToString("N2"))
+                    TensionPercentRow.Cells(ColIndex).Value = (((H / myDesign.SIBreakingLoad) * 100).ToString("N2"))
                     ColIndex = ColIndex + 1
                 Next
 
@@ -353,35 +351,34 @@ Public Class frmStringingTable
 
                 If IncSpan = 0 Then IncSpan = 1
 
-                For Samples As Single = StartSpan To EndSpan Step IncSpan
+                For Span As Single = StartSpan To EndSpan Step IncSpan
                     SagRow = New DataGridViewRow
                     SagRow.CreateCells(dgSags)
 
-                    SagRow.Cells(0).Value = Samples
-                    ' Despite its name, this indexes columns, starting after the span cell.
-                    RowIndex = 1
+                    SagRow.Cells(0).Value = Span
+                    ' Columns start after the span cell.
+                    SagColIndex = 1
                     For Temperature As Single = StartTemperature To EndTemperature Step IncTemperature
 
                         ' Tension does not depend on span because MES is fixed, so each
                         ' temperature re-solves the same value as the tension rows.
-                        P = Math.Sqrt((myDesign.SISelfWeight ^ 2) + ((myDesign.WindPressure * myDesign.SIDiameter) ^ 2))
-                        bStart = (((myDesign.CatenaryConstant1 * myDesign.SelfWeight * MES) / Tension) ^ 2) - Tension + (myDesign.CatenaryConstant2 * (Temperature - TempEveryDay))
-                        bMid = (myDesign.CatenaryConstant1 * P * MES) ^ 2
-                        L = Tension 'Start Tension as an initial value
+                        TotalLoad = Math.Sqrt((myDesign.SISelfWeight ^ 2) + ((myDesign.WindPressure * myDesign.SIDiameter) ^ 2))
+                        C2 = (((myDesign.CatenaryConstant1 * myDesign.SelfWeight * MES) / Tension) ^ 2) - Tension + (myDesign.CatenaryConstant2 * (Temperature - TempEveryDay))
+                        C3 = (myDesign.CatenaryConstant1 * TotalLoad * MES) ^ 2
+                        H = Tension 'Start Tension as an initial value
                         'Use Newton-Raphson to get a value of H
                         Do
-                            bFinish = ((L ^ 2) * (L + bStart) - bMid) / (L * ((3 * L) + (2 * bStart)))
-                            L = L - bFinish
-                            Iterations = Iterations + 1
-                        Loop While Math.Abs(bFinish) > 1
+                            Correction = ((H ^ 2) * (H + C2) - C3) / (H * ((3 * H) + (2 * C2)))
+                            H = H - Correction
+                        Loop While Math.Abs(Correction) > 1
 
                         ' Parabolic sag w S^2 / (8H), e.g. 10 N/m over 100 m at 10000 gives 10 *
                         ' 10000 / 80000 = 1.25 m.
-                        Dim fSag As Single = (myDesign.SISelfWeight * (Samples ^ 2)) / (8 * L)
+                        Dim fSag As Single = (myDesign.SISelfWeight * (Span ^ 2)) / (8 * H)
 
 
-                        SagRow.Cells(RowIndex).Value = fSag.ToString("N2")
-                        RowIndex = RowIndex + 1
+                        SagRow.Cells(SagColIndex).Value = fSag.ToString("N2")
+                        SagColIndex = SagColIndex + 1
                     Next
 
                     dgSags.Rows.Add(SagRow)
@@ -446,7 +443,7 @@ Public Class frmStringingTable
         Dim r As Integer
         Dim cellsize As SizeF
         Dim sf As New StringFormat
-        Dim drawBottomBorder As Boolean
+        Dim drewTopBorder As Boolean
         Dim faceFont As Font
         Dim cellAlign As DataGridViewContentAlignment
 
@@ -469,7 +466,6 @@ Public Class frmStringingTable
         minheight = 0
 
         Dim fontTitle As New Font("Arial", 10, FontStyle.Bold, GraphicsUnit.Point)
-        Dim fontHeading As New Font("Arial", 8, FontStyle.Bold, GraphicsUnit.Point)
         Dim fontText As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
 
         sf.Alignment = StringAlignment.Far
@@ -598,9 +594,9 @@ Public Class frmStringingTable
 
 
                     cellAlign = dgSags.Rows(r).Cells(c).Style.Alignment
-                    ' Zero is NotSet, so the column default is used. Any value not matched below
+                    ' NotSet takes the column default. Any value not matched below
                     ' is right-aligned.
-                    If cellAlign = 0 Then cellAlign = dgSags.Columns(c).DefaultCellStyle.Alignment
+                    If cellAlign = DataGridViewContentAlignment.NotSet Then cellAlign = dgSags.Columns(c).DefaultCellStyle.Alignment
                     Select Case cellAlign
                         Case DataGridViewContentAlignment.MiddleLeft
                             sf.Alignment = StringAlignment.Near
@@ -626,10 +622,10 @@ Public Class frmStringingTable
             Next c
 
             ' Draw a border above the first row.
-            If Not drawBottomBorder Then
-                ' drawBottomBorder is local, so this top line is drawn once on each page.
+            If Not drewTopBorder Then
+                ' drewTopBorder is local, so this top line is drawn once on each page.
                 e.Graphics.DrawLine(Pens.Gray, e.MarginBounds.Left, py, x, py)
-                drawBottomBorder = True
+                drewTopBorder = True
             End If
 
             ' Adjust the starter y value.
@@ -663,7 +659,6 @@ Public Class frmStringingTable
         Next c
         e.Graphics.DrawLine(Pens.Gray, x, dy, x, py)
         fontTitle.Dispose()
-        fontHeading.Dispose()
         fontText.Dispose()
         sf.Dispose()
 
@@ -756,13 +751,13 @@ Public Class frmStringingTable
         cmbConductor.Items.Clear()
         collConductorsInGroup.Clear()
 
-        For Each oCat As CYREVIOConductor In ZalvaReltart.collConductors
+        For Each oConductor As CYREVIOConductor In ZalvaReltart.collConductors
             ' Conductors belong to a group by matching its name exactly, in the order they appear
             ' in collConductors.
-            If oCat.Group = ZalvaReltart.collConductorGroups(iPick) Then
-                collConductorsInGroup.Add(oCat)
+            If oConductor.Group = ZalvaReltart.collConductorGroups(iPick) Then
+                collConductorsInGroup.Add(oConductor)
 
-                cmbConductor.Items.Add(oCat.Name & " " & oCat.Description)
+                cmbConductor.Items.Add(oConductor.Name & " " & oConductor.Description)
             End If
         Next
 
