@@ -46,13 +46,13 @@ Public Class frmTensionSagBlowout
 
     Private Sub btnCalculate_Click(sender As System.Object, e As System.EventArgs) Handles btnCalculate.Click
 
-        ' Allok is set True by any failed check. The calculation below runs only while it stays
-        ' False.
-        Dim Allok As Boolean
+        ' bAnyInputInvalid is set True by any failed check. The calculation below runs only while
+        ' it stays False.
+        Dim bAnyInputInvalid As Boolean
         Dim SEverydayTension As Single
         Dim SEverydayTemp As Single
 
-        Dim SEverydaySagLevel As Single
+        Dim SWind As Single
 
         Dim SSpan As Single
         Dim SMES As Single
@@ -61,35 +61,34 @@ Public Class frmTensionSagBlowout
         Dim TempLoad As Single
         Dim STemp As Single
         Dim TempTension As Single
-        Dim Check As Single
-        Dim Denom As Single
+        Dim A1 As Single
+        Dim A2 As Single
         Dim drow As DataGridViewRow
 
-        Dim i As Integer
 
         If cmbConductor.SelectedIndex = -1 Then
             Me.ErrorProvider1.SetError(cmbConductor, "No Conductor selected")
-            Allok = True
+            bAnyInputInvalid = True
         End If
 
         If Not IsNumeric(txtStringing.Text) Then
             ErrorProvider1.SetError(txtStringing, "Invalid Character")
-            Allok = True
+            bAnyInputInvalid = True
         End If
 
         If Not IsNumeric(txtMES.Text) Then
             ErrorProvider1.SetError(txtMES, "Invalid Character")
-            Allok = True
+            bAnyInputInvalid = True
         End If
 
         If Not IsNumeric(txtSTemperature.Text) Then
             ErrorProvider1.SetError(txtSTemperature, "Invalid Character")
-            Allok = True
+            bAnyInputInvalid = True
         End If
 
         If Not IsNumeric(txtSpan.Text) Then
             Me.ErrorProvider1.SetError(txtSpan, "Invalid Character")
-            Allok = True
+            bAnyInputInvalid = True
         End If
 
         For Each drow In dgCases.Rows
@@ -98,17 +97,17 @@ Public Class frmTensionSagBlowout
                 ' typed text, not its last committed value.
                 If Not IsNumeric(CStr(drow.Cells(1).EditedFormattedValue)) Then
                     Me.ErrorProvider1.SetError(dgCases, "Invalid Character")
-                    Allok = True
+                    bAnyInputInvalid = True
                 End If
                 If Not IsNumeric(CStr(drow.Cells(2).EditedFormattedValue)) Then
                     Me.ErrorProvider1.SetError(dgCases, "Invalid Character")
-                    Allok = True
+                    bAnyInputInvalid = True
                 End If
 
             End If
         Next
 
-        If Not Allok Then
+        If Not bAnyInputInvalid Then
             ' These implicit string-to-Single conversions rely on the IsNumeric checks above and
             ' use the current culture.
             SEverydayTemp = txtSTemperature.Text
@@ -134,10 +133,10 @@ Public Class frmTensionSagBlowout
                 If Not drow.IsNewRow Then
 
                     ' Column 1 is the row temperature. Column 2 (Wind (Pa)) goes into
-                    ' SEverydaySagLevel and is multiplied by SIDiameter to give the horizontal
+                    ' SWind and is multiplied by SIDiameter to give the horizontal
                     ' load per length used in TempLoad and blowout.
                     STemp = drow.Cells(1).EditedFormattedValue
-                    SEverydaySagLevel = drow.Cells(2).EditedFormattedValue    '2.3
+                    SWind = drow.Cells(2).EditedFormattedValue    '2.3
 
                     ' Wind is reset to zero on myDesign for every row, so the design data stays at
                     ' still-air values. This row's wind enters only through TempLoad.
@@ -145,7 +144,7 @@ Public Class frmTensionSagBlowout
                     myDesign.ConductorCalculations()
 
                     'Catenary load  - weight plus wind
-                    TempLoad = Math.Sqrt(myDesign.SISelfWeight ^ 2 + (SEverydaySagLevel * myDesign.SIDiameter) ^ 2)
+                    TempLoad = Math.Sqrt(myDesign.SISelfWeight ^ 2 + (SWind * myDesign.SIDiameter) ^ 2)
 
                     'Cubic curve constants for a conductor using the catenary states equation
                     'T^2*(T +A1) = A2
@@ -160,31 +159,28 @@ Public Class frmTensionSagBlowout
 
                     'Initial start point for calculating here is the ever-day tension
                     'Denominator of the catenary constant (DeadTension^2-LoadTension^2
-                    Check = CSng(Math.Pow(myDesign.CatenaryConstant1 * myDesign.SelfWeight * SMES / SDeadTension, 2) - SDeadTension + myDesign.CatenaryConstant2 * (STemp - SEverydayTemp))
-                    ' Denom is the right-hand constant of the cubic, (CatenaryConstant1 × TempLoad
+                    A1 = Math.Pow(myDesign.CatenaryConstant1 * myDesign.SelfWeight * SMES / SDeadTension, 2) - SDeadTension + myDesign.CatenaryConstant2 * (STemp - SEverydayTemp)
+                    ' A2 is the right-hand constant of the cubic, (CatenaryConstant1 × TempLoad
                     ' × MES)², so it grows with the square of this row's combined load.
-                    Denom = (myDesign.CatenaryConstant1 * TempLoad * SMES) ^ 2
+                    A2 = (myDesign.CatenaryConstant1 * TempLoad * SMES) ^ 2
                     ' The everyday tension is the starting guess for each row. A row whose
                     ' temperature and load match everyday conditions should converge in very few
                     ' steps.
                     TempTension = SDeadTension
-                    Dim Numerator As Single
+                    Dim Correction As Single
                     Do
-                        ' Newton step for the state equation f(T) = T²(T + Check) − Denom, whose
-                        ' derivative is 3T² + 2T·Check = T(3T + 2Check). Iteration starts at the
+                        ' Newton step for the state equation f(T) = T²(T + A1) − A2, whose
+                        ' derivative is 3T² + 2T·A1 = T(3T + 2A1). Iteration starts at the
                         ' everyday tension and stops once a step is no larger than 1 in the
                         ' tension's own unit.
-                        Numerator = (TempTension ^ 2 * (TempTension + Check) - Denom) / (TempTension * (3.0F * TempTension + 2.0F * Check))
-                        TempTension -= Numerator
-                        i += 1
-                    Loop Until System.Math.Abs(Numerator) <= 1
+                        Correction = (TempTension ^ 2 * (TempTension + A1) - A2) / (TempTension * (3.0F * TempTension + 2.0F * A1))
+                        TempTension -= Correction
+                    Loop Until System.Math.Abs(Correction) <= 1
 
                     ' TempTension stays in the internal unit for the percentage, sag and blowout
                     ' below. Only the displayed value is divided by 1000, so 25000 shows as
                     ' "25.000" kN.
-                    Dim abb As Single = (TempTension) / 1000.0F   '11/12/2017 convert now to kN for the entire program
-
-                    drow.Cells(3).Value = (abb).ToString("0.000")
+                    drow.Cells(3).Value = (TempTension / 1000.0F).ToString("0.000")   '11/12/2017 convert now to kN for the entire program
 
                     'calculate pecentage
 
@@ -208,7 +204,7 @@ Public Class frmTensionSagBlowout
 
                     'calculat blowout
 
-                    Dim SBlowOut As Single = SEverydaySagLevel * myDesign.SIDiameter * SSpan ^ 2 / (8.0F * TempTension)
+                    Dim SBlowOut As Single = SWind * myDesign.SIDiameter * SSpan ^ 2 / (8.0F * TempTension)
 
                     ' Blowout uses the same parabola with the horizontal wind load per length in
                     ' place of self weight. Both use this row's tension, not the everyday one.
@@ -348,8 +344,8 @@ Public Class frmTensionSagBlowout
 
         Dim filepathname As String
         Dim fileversion As Integer = 1
-        Dim scoefTemp As Single
-        Dim scoefTension As Single
+        Dim sTemp As Single
+        Dim sWind As Single
         Dim drow As DataGridViewRow
         Dim sLoadCaseID As String
 
@@ -379,12 +375,12 @@ Public Class frmTensionSagBlowout
 
             For Each drow In dgCases.Rows
                 If Not drow.IsNewRow Then
-                    scoefTemp = drow.Cells(1).EditedFormattedValue
-                    scoefTension = drow.Cells(2).EditedFormattedValue
+                    sTemp = drow.Cells(1).EditedFormattedValue
+                    sWind = drow.Cells(2).EditedFormattedValue
                     sLoadCaseID = drow.Cells(0).EditedFormattedValue
                     filesavestream.Write(sLoadCaseID)
-                    filesavestream.Write(scoefTemp)
-                    filesavestream.Write(scoefTension)
+                    filesavestream.Write(sTemp)
+                    filesavestream.Write(sWind)
 
                 End If
             Next
@@ -397,8 +393,8 @@ Public Class frmTensionSagBlowout
 
     Private Sub btnOpenLoadcase_Click(sender As System.Object, e As System.EventArgs) Handles btnOpenLoadcase.Click
 
-        Dim scoefTemp As Single
-        Dim scoefTension As Single
+        Dim sTemp As Single
+        Dim sWind As Single
         Dim ir As Integer
         Dim sFileVersion As Integer
         Dim filepathname As String
@@ -415,25 +411,25 @@ Public Class frmTensionSagBlowout
         If filepathname.Length > 0 Then
 
             Dim datastream As New FileStream(filepathname, FileMode.Open)
-            Dim filesavestream As New BinaryReader(datastream)
+            Dim filereadstream As New BinaryReader(datastream)
             ' The grid is cleared before the tag is checked, so a rejected file still empties the
             ' table.
             dgCases.Rows.Clear()
 
-            If filesavestream.ReadString = "CYREVIOCalculatorLoadcaseSet" Then
-                sFileVersion = filesavestream.ReadInt32    'read file version number
+            If filereadstream.ReadString = "CYREVIOCalculatorLoadcaseSet" Then
+                sFileVersion = filereadstream.ReadInt32    'read file version number
 
                 If sFileVersion = 1 Then
                     Dim drow As DataGridViewRow
                     ' Row count comes from the file. Zero or a negative value adds no rows.
-                    Dim MaxRow As Integer = filesavestream.ReadInt32
+                    Dim MaxRow As Integer = filereadstream.ReadInt32
                     For ir = 1 To MaxRow
                         'read in loadcase ID
 
-                        sLoadCaseID = filesavestream.ReadString
+                        sLoadCaseID = filereadstream.ReadString
 
-                        scoefTemp = filesavestream.ReadSingle
-                        scoefTension = filesavestream.ReadSingle
+                        sTemp = filereadstream.ReadSingle
+                        sWind = filereadstream.ReadSingle
 
                         drow = New DataGridViewRow
 
@@ -441,8 +437,8 @@ Public Class frmTensionSagBlowout
                         ' line up with the saved fields.
                         drow.CreateCells(dgCases)
                         drow.Cells(0).Value = sLoadCaseID
-                        drow.Cells(1).Value = scoefTemp
-                        drow.Cells(2).Value = scoefTension
+                        drow.Cells(1).Value = sTemp
+                        drow.Cells(2).Value = sWind
 
                         dgCases.Rows.Add(drow)
 
@@ -453,7 +449,7 @@ Public Class frmTensionSagBlowout
             Else
                 MsgBox("File is not the correct type")
             End If
-            filesavestream.Close()
+            filereadstream.Close()
             datastream.Close()
 
         End If
@@ -616,7 +612,7 @@ Public Class frmTensionSagBlowout
         Dim MyMeasure As SizeF
         Dim rowcount As Integer
         Dim columncount As Integer
-        Dim reachedPageWidth As Boolean
+        Dim drewTopBorder As Boolean
         Dim faceCaption As Font
         Dim faceTable As Font
         Dim faceMetric As Font
@@ -668,7 +664,7 @@ Public Class frmTensionSagBlowout
         xMargin = lMargin + (e.MarginBounds.Width) / 2
         e.Graphics.DrawString(PrintString, faceCaption, Brushes.Black, xMargin, yMargin, MyFmt)
 
-        yMargin = CSng(yMargin + (MyMeasure.Height * 1.5))
+        yMargin = yMargin + (MyMeasure.Height * 1.5)
 
         sText = "Conductor: " & myDesign.ConductorName & " " & myDesign.ConductorDescription
         MyFmt.Alignment = StringAlignment.Near
@@ -717,7 +713,7 @@ Public Class frmTensionSagBlowout
         MyMeasure = e.Graphics.MeasureString(sText, faceTable)
         xMargin = e.MarginBounds.Left + 20
         e.Graphics.DrawString(sText, faceTable, Brushes.Black, xMargin, yMargin, MyFmt)
-        yMargin = CSng(yMargin + MyMeasure.Height * 1.25)
+        yMargin = yMargin + MyMeasure.Height * 1.25
 
         'Report Conditions
         sText = "Everyday Conditions"
@@ -759,7 +755,7 @@ Public Class frmTensionSagBlowout
         MyMeasure = e.Graphics.MeasureString(sText, faceTable)
         xMargin = e.MarginBounds.Left + 20
         e.Graphics.DrawString(sText, faceTable, Brushes.Black, xMargin, yMargin, MyFmt)
-        yMargin = CSng(yMargin + MyMeasure.Height * 1.25)
+        yMargin = yMargin + MyMeasure.Height * 1.25
 
         'Span level
         'Report Conditions
@@ -784,7 +780,7 @@ Public Class frmTensionSagBlowout
         MyMeasure = e.Graphics.MeasureString(sText, faceTable)
         xMargin = e.MarginBounds.Left + 20
         e.Graphics.DrawString(sText, faceTable, Brushes.Black, xMargin, yMargin, MyFmt)
-        yMargin = CSng(yMargin + MyMeasure.Height * 2.0)
+        yMargin = yMargin + MyMeasure.Height * 2.0
 
         'remember y position
         tMargin = yMargin
@@ -885,11 +881,11 @@ Public Class frmTensionSagBlowout
 
             Next
 
-            ' reachedPageWidth is local, so the line above the first row is drawn once on each
+            ' drewTopBorder is local, so the line above the first row is drawn once on each
             ' page.
-            If Not reachedPageWidth Then
+            If Not drewTopBorder Then
                 e.Graphics.DrawLine(Pens.Gray, lMargin, tMargin, colMargin, tMargin)
-                reachedPageWidth = True
+                drewTopBorder = True
             End If
 
             tMargin = tMargin + HdrHt
