@@ -63,8 +63,8 @@ Public Class frmConductorLibary
     End Sub
 
     Private Sub SaveConductorData(ByRef wasErrorSaving As Boolean)
-        Dim s As System.IO.FileStream
-        Dim k As System.IO.BinaryWriter
+        Dim fs As System.IO.FileStream
+        Dim sf As System.IO.BinaryWriter
         Dim objRow As DataGridViewRow
         Dim c As CYREVIOConductor
         Dim X As Integer
@@ -111,19 +111,19 @@ Public Class frmConductorLibary
         If wasErrorSaving Then Exit Sub
 
         ' Save the data into a Conductor Library file
-        s = New IO.FileStream(myConductorLibrary, IO.FileMode.Create, IO.FileAccess.Write)
-        k = New IO.BinaryWriter(s)
+        fs = New IO.FileStream(myConductorLibrary, IO.FileMode.Create, IO.FileAccess.Write)
+        sf = New IO.BinaryWriter(fs)
         ' Write the File Indicator(fixed) and File Version (changes if the order of fields in file changes)
-        k.Write("CYREVIOConductorLibrary")
+        sf.Write("CYREVIOConductorLibrary")
         ' The version number is written straight after the file marker, so a reader can check both
         ' before reading the fields. Any change to the order of fields that Write produces needs a
         ' new number here.
-        k.Write(versionNumber)
+        sf.Write(versionNumber)
         ' Write the Conductor Group Count
-        k.Write(ZalvaReltart.collConductorGroups.Count)
+        sf.Write(ZalvaReltart.collConductorGroups.Count)
         ' Write each Conductor Group
         For Each strGroup As String In ZalvaReltart.collConductorGroups
-            k.Write(strGroup)
+            sf.Write(strGroup)
         Next
         ' Copy each currently displayed row into its conductor
         For Each objRow In dgConductors.Rows
@@ -156,14 +156,14 @@ Public Class frmConductorLibary
         ' Write the number of conductors, then those of the other groups and the grid's rows, so a
         ' row gone from the grid is not written
         Dim saved = collConductors.Where(Function(d) d.Group <> cmbGroup.Text OrElse shown.Contains(d)).ToList()
-        k.Write(saved.Count)
+        sf.Write(saved.Count)
         For Each c In saved
-            c.Write(k)
+            c.Write(sf)
         Next
         ' The writer is closed before the stream so its buffered data reaches the file before the
         ' library is read back in.
-        k.Close()
-        s.Close()
+        sf.Close()
+        fs.Close()
 
         ' Read back in the current library ready for use
         ReadConductorLibrary(myConductorLibrary)
