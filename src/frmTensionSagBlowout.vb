@@ -516,7 +516,7 @@ Public Class frmTensionSagBlowout
             Else
                 If Not dgCases.CurrentRow.IsNewRow Then
                     If e.RowIndex = dgCases.CurrentRow.Index Then
-                        Call ClearRow(CInt(e.RowIndex))
+                        Call ClearRow(e.RowIndex)
                     End If
                 End If
             End If
