@@ -5,7 +5,7 @@ Module ZalvaReltart
     Public SavedMES As Single
 
     Public myConductorLibrary As String
-    Public fmString As String 'String that defines the current form state
+    Public fmString As String 'Number format of the MES, such as "N1"
     Public iConductor As Integer
     Public iGroup As Integer
     ''' <summary>
@@ -193,15 +193,15 @@ End Module
 Public Class CYREVIOConductor
     Public Name As String
     Public Description As String
-    Public ConductorArea As Single 'SquareMil
-    Public SelfWeight As Single 'PoundsPerFoot
-    Public Diameter As Single 'Inches
-    Public E As Single 'ElasticModulusMillionsPoundsPerSquareInch
-    Public CTE As Single 'CoeffthermalExpansion per degC
-    Public CBL As Single 'BreakingLoad pounds
-    Public EverydayTemperature As Single 'degrees F
-    Public MaxAllowableLoad As Single 'Pounds
-    Public EveryDayLoad As Single 'Pounds
+    Public ConductorArea As Single 'SquareMillimetres
+    Public SelfWeight As Single 'NewtonsPerMetre
+    Public Diameter As Single 'Millimetres
+    Public E As Single 'ElasticModulusGigaPascals
+    Public CTE As Single 'CoeffthermalExpansion x10^-6 per degC
+    Public CBL As Single 'BreakingLoad kN
+    Public EverydayTemperature As Single 'degrees C
+    Public MaxAllowableLoad As Single 'PercentOfBreakingLoad
+    Public EveryDayLoad As Single 'PercentOfBreakingLoad
     Public PartNumber As String
     Public VeltatecConductorTag As String
     Public UnitCost As Single
@@ -272,7 +272,7 @@ Public Class CYREVIOConductor
 End Class
 
 Public Class CYREVIOConductorDesignData
-    Public WindPressure As Single  'Pounds per square foot
+    Public WindPressure As Single  'Pascals
     Public EveryDayLoad As Single  'EveryDayLoadPercentOfConductorBreakingLoad
     Public VoltageDescription As String
     Public VoltageValue As Single
@@ -280,14 +280,14 @@ Public Class CYREVIOConductorDesignData
     Public NoOfWires As Integer
     Public ConductorName As String
     Public ConductorDescription As String
-    Public ConductorArea As Single  'SquareMil
-    Public SelfWeight As Single  'PoundsPerFoot
-    Public Diameter As Single  'Inches
-    Public E As Single  'ElasticModulusMillionsPoundsPerSquareInch
-    Public CTE As Single  'CoeffthermalExpansion per degC
-    Public CBL As Single  'BreakingLoad pounds
-    Public EveryDayTemperature As Single  'degrees F
-    Public MaxAllowableLoad As Single  'Pounds
+    Public ConductorArea As Single  'SquareMillimetres
+    Public SelfWeight As Single  'NewtonsPerMetre
+    Public Diameter As Single  'Millimetres
+    Public E As Single  'ElasticModulusGigaPascals
+    Public CTE As Single  'CoeffthermalExpansion x10^-6 per degC
+    Public CBL As Single  'BreakingLoad kN
+    Public EveryDayTemperature As Single  'degrees C
+    Public MaxAllowableLoad As Single  'PercentOfBreakingLoad
     Public VeltatecConductorTag As String
     Public UnitCost As Single
     ' Calculated Information
